@@ -641,7 +641,7 @@ Public Class Form1
 
     Private Sub DataGridView2_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView2.CellEnter
         DataGridView1.Rows(intROW).Cells(intCOL).Selected = False
-        DataGridView1.Rows(intROW + 1).Cells(intCOL).Selected = False
+        DataGridView1.Rows(intROW Xor 1).Cells(intCOL).Selected = False
         DataGridView1.Rows(e.RowIndex * 2).Cells(e.ColumnIndex).Selected = True
         DataGridView1.Rows((e.RowIndex * 2) + 1).Cells(e.ColumnIndex).Selected = True
         intROW = e.RowIndex * 2
