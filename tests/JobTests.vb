@@ -3,17 +3,7 @@ Imports pregen.Tests.TestRom
 
 '利用者の作業ごとに一つ
 Public Class JobTests
-    Implements IDisposable
-    Private ReadOnly file As String = MakeRom()
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        IO.File.Delete(file)
-    End Sub
-
-    Private Function Cell(ByVal f As pregen.Form1, ByVal col As Integer, ByVal row As Integer) As DataGridViewCell
-        f.DataGridView1.CurrentCell = f.DataGridView1.Rows(row).Cells(col)
-        Return f.DataGridView1.CurrentCell
-    End Function
+    Inherits RomTest
 
     <Fact>
     Public Sub Start_OpensTheEditorWithStagesAndSwatches()

@@ -3,12 +3,7 @@ Imports pregen.Tests.TestRom
 
 '作業が頼る決まりごと
 Public Class RuleTests
-    Implements IDisposable
-    Private ReadOnly file As String = MakeRom()
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        IO.File.Delete(file)
-    End Sub
+    Inherits RomTest
 
     Private Function Pixel(ByVal f As pregen.Form1, ByVal x As Integer) As Integer
         Return DirectCast(f.DataGridView1.Rows(2).Cells(0).Value, Bitmap).GetPixel(x, 0).ToArgb()
@@ -37,7 +32,7 @@ Public Class RuleTests
             Assert.Equal({sw(1), sw(2)}, {Pixel(f, 0), SpritePixel(f)})
             f.ComboBox1.SelectedIndex = 29
             Assert.Equal({sw(1), sw(3)}, {Pixel(f, 0), SpritePixel(f)})
-            f.DataGridView1.CurrentCell = f.DataGridView1.Rows(3).Cells(0)
+            Cell(f, 0, 3)
             Raise(Pick(f.Panel2, "00"), "OnClick", EventArgs.Empty)
             Assert.Equal(sw(1), DirectCast(f.DataGridView1.Rows(3).Cells(0).Value, Bitmap).GetPixel(0, 0).ToArgb())
         End Using
@@ -59,9 +54,8 @@ Public Class RuleTests
     Public Sub BgTile_LeavesTheSpriteRowsAlone()
         Using f As pregen.Form1 = Opened(file)
             For row As Integer = 0 To 1
-                Dim c As DataGridViewCell = f.DataGridView1.Rows(row).Cells(0)
+                Dim c As DataGridViewCell = Cell(f, 0, row)
                 Dim tag As Object = c.Tag, image As Object = c.Value
-                f.DataGridView1.CurrentCell = c
                 Raise(Pick(f.Panel2, "05"), "OnClick", EventArgs.Empty)
                 Assert.Equal(tag, c.Tag)
                 Assert.Same(image, c.Value)

@@ -71,3 +71,19 @@ Module TestRom
         Return True
     End Function
 End Module
+
+'ROM イメージを作り、終わると消すテスト
+Public MustInherit Class RomTest
+    Implements IDisposable
+    Protected ReadOnly file As String = MakeRom()
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        IO.File.Delete(file)
+    End Sub
+
+    '利用者がマップのセルをクリックしたときのように選ぶ
+    Protected Function Cell(ByVal f As pregen.Form1, ByVal col As Integer, ByVal row As Integer) As DataGridViewCell
+        f.DataGridView1.CurrentCell = f.DataGridView1.Rows(row).Cells(col)
+        Return f.DataGridView1.CurrentCell
+    End Function
+End Class
