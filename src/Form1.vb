@@ -614,6 +614,7 @@ Public Class Form1
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        If data.Length <= 1 Then Return
         'MAPを保存する
         Dim idx As Integer = posimg(ComboBox1.SelectedIndex)
         Dim idxs As Integer
@@ -634,6 +635,7 @@ Public Class Form1
     End Sub
 
     Private Sub DataGridView1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataGridView1.Click
+        If intCOL < 0 Then Return
         Dim ROW As Integer = Fix(intROW / 2)
         Dim COL As Integer = intCOL
         Label2.Text = DataGridView1.Rows(intROW).Cells(intCOL).Tag & " : " & DataGridView2.Rows(ROW).Cells(COL).Value
@@ -648,15 +650,21 @@ Public Class Form1
         intCOL = e.ColumnIndex
     End Sub
 
+    Private Sub DataGridView2_CellValidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellValidatingEventArgs) Handles DataGridView2.CellValidating
+        '上書き保存で１バイトに戻せる２桁までの１６進だけを受け付ける
+        e.Cancel = Not System.Text.RegularExpressions.Regex.IsMatch(CStr(e.FormattedValue), "^[0-9A-Fa-f]{1,2}$")
+    End Sub
+
     Private Sub DataGridView1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataGridView1.KeyDown
         Const KEY_CTRL As Keys = Keys.Control
         Const KEY_C As Keys = Keys.C
         Const KEY_V As Keys = Keys.V
 
+        If intCOL < 0 Then Return
         If (e.Modifiers And KEY_CTRL) = KEY_CTRL Then
-            If (e.KeyData And Keys.C) = KEY_C Then
+            If e.KeyCode = KEY_C Then
                 strTAG = DataGridView1.Rows(intROW).Cells(intCOL).Tag
-            ElseIf (e.KeyData And Keys.V) = KEY_V And Not strTAG = "" Then
+            ElseIf e.KeyCode = KEY_V And Not strTAG = "" Then
                 DataGridView1.Rows(intROW).Cells(intCOL).Tag = strTAG
                 EndEdit(intCOL, intROW)
                 Sprite(intCOL)

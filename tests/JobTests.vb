@@ -54,6 +54,10 @@ Public Class JobTests
 
     <Fact>
     Public Sub Click_ShowsMapAndItemCode()
+        Using f As pregen.Form1 = Started()
+            Raise(f.DataGridView1, "OnClick", EventArgs.Empty)     'ドロップ前の空のマップ
+            Assert.Equal("", f.Label2.Text)
+        End Using
         Using f As pregen.Form1 = Opened(file)
             Cell(f, 1, 15)
             Raise(f.DataGridView1, "OnClick", EventArgs.Empty)
@@ -86,6 +90,9 @@ Public Class JobTests
 
     <Fact>
     Public Sub CtrlC_CtrlV_CopiesACell()
+        Using f As pregen.Form1 = Started()
+            Raise(f.DataGridView1, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.C))     'ドロップ前の空のマップ
+        End Using
         Using f As pregen.Form1 = Opened(file)
             Cell(f, 1, 2)
             Raise(f.DataGridView1, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.C))
@@ -106,12 +113,19 @@ Public Class JobTests
             f.DataGridView2.EditingControl.Text = "3A"
             f.DataGridView2.EndEdit()
             Assert.Equal("3A", f.DataGridView2.Rows(2).Cells(5).Value)
+            f.DataGridView2.BeginEdit(True)
+            f.DataGridView2.EditingControl.Text = "G0"               '１６進でない
+            Assert.False(f.DataGridView2.EndEdit())
+            Assert.Equal("3A", f.DataGridView2.Rows(2).Cells(5).Value)
         End Using
     End Sub
 
     <Fact>
     Public Sub Save_WritesTheEditsIntoTheRom()
         Dim before() As Byte = IO.File.ReadAllBytes(file)
+        Using f As pregen.Form1 = Started()
+            Raise(f.Button1, "OnClick", EventArgs.Empty)           'ドロップ前
+        End Using
         Using f As pregen.Form1 = Opened(file)
             Cell(f, 2, 9)
             Raise(Pick(f.Panel2, "05"), "OnClick", EventArgs.Empty)

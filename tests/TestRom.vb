@@ -46,10 +46,16 @@ Module TestRom
         Return New DragEventArgs(New DataObject(DataFormats.FileDrop, data), 0, 0, 0, DragDropEffects.All, DragDropEffects.None)
     End Function
 
-    '起動して ROM をドロップしたフォーム
-    Public Function Opened(ByVal file As String) As pregen.Form1
+    '起動しただけのフォーム
+    Public Function Started() As pregen.Form1
         Dim f As New pregen.Form1
         f.Show()
+        Return f
+    End Function
+
+    '起動して ROM をドロップしたフォーム
+    Public Function Opened(ByVal file As String) As pregen.Form1
+        Dim f As pregen.Form1 = Started()
         Raise(f, "OnDragDrop", DragArgs(New String() {file}))
         Return f
     End Function
