@@ -15,8 +15,6 @@ Public Class Form1
     Private posimg As ArrayList
 
     Private Sub Form1_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragDrop
-        Dim type As String = ""
-        Dim tmp As String = ""
         Dim filename() As String = CType(e.Data.GetData(DataFormats.FileDrop), String())
 
         ' ファイルが1つも無い場合は返る
@@ -36,7 +34,7 @@ Public Class Form1
             back(i) = New Bitmap(128, 128)
             mons(i) = New Bitmap(128, 128)
             txt(i) = ""
-            txt_read(PATH & "\p" & (i + 1) & ".txt", txt(i))
+            TXT_READ(PATH & "\p" & (i + 1) & ".txt", txt(i))
 
             '６４以降
             Dim j As Integer
@@ -260,7 +258,6 @@ Public Class Form1
         Next
 
         'アイテムマップ
-        idx = 0
         idx = stt + 1024
 
         DataGridView2.Columns.Clear()
@@ -457,8 +454,7 @@ Public Class Form1
 
         SpritePos(val, addX, addY)
         If addX + addY > 0 Then
-            Dim ptnTop As Integer = (Convert.ToInt32(DataGridView1.Rows(1).Cells(x).Tag, 16) And 15) * 16
-            Dim Row As Integer = ptnTop / 16
+            Dim Row As Integer = Convert.ToInt32(DataGridView1.Rows(1).Cells(x).Tag, 16) And 15
             picMap = DataGridView1.Rows(Row).Cells(x).Value
             For xx As Integer = 0 To 31
                 For y As Integer = 0 To 15
@@ -637,8 +633,7 @@ Public Class Form1
     Private Sub DataGridView1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataGridView1.Click
         If intCOL < 0 Then Return
         Dim ROW As Integer = Fix(intROW / 2)
-        Dim COL As Integer = intCOL
-        Label2.Text = DataGridView1.Rows(intROW).Cells(intCOL).Tag & " : " & DataGridView2.Rows(ROW).Cells(COL).Value
+        Label2.Text = DataGridView1.Rows(intROW).Cells(intCOL).Tag & " : " & DataGridView2.Rows(ROW).Cells(intCOL).Value
     End Sub
 
     Private Sub DataGridView2_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView2.CellEnter
